@@ -5,10 +5,11 @@ Public Class XCrypto
 
     Private Shared Function HashData(ByVal algo As HashAlgorithm, _
             ByVal data As String) As String
-        ' Characters outside ASCII become '?', so such inputs can share a hash, and changing the
-        ' encoding would change every stored hash. A null string throws ArgumentNullException.
-        Dim byteData() As Byte = ASCIIEncoding.ASCII.GetBytes(data)
+        ' Text is read as UTF-8, so each character counts and ASCII text keeps its ASCII bytes.
+        ' A null string throws ArgumentNullException.
+        Dim byteData() As Byte = Encoding.UTF8.GetBytes(data)
         Dim byteHash() As Byte = algo.ComputeHash(byteData)
+        algo.Dispose()
         ' Output length is fixed per algorithm: SHA-1's 20 bytes give 28 characters, and SHA-512's
         ' 64 bytes give 88.
         Return Convert.ToBase64String(byteHash, 0, byteHash.Length)

@@ -10,8 +10,8 @@ Public Class XCryptoTests
     End Sub
 
     <Fact>
-    Public Sub TextOutsideAsciiHashesAsQuestionMarkAndNothingThrows()
-        Assert.Equal(XCrypto.SHA256("?"), XCrypto.SHA256("é"))
+    Public Sub TextOutsideAsciiKeepsItsOwnHashAndNothingThrows()
+        Assert.NotEqual(XCrypto.SHA256("?"), XCrypto.SHA256("é"))
         Assert.Throws(Of ArgumentNullException)(Function() XCrypto.SHA256(Nothing))
     End Sub
 
